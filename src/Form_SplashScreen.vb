@@ -1,0 +1,3 @@
+Public Class Form_SplashScreen
+
+End Class
