@@ -59,6 +59,7 @@ Public Module TestPanel
             .Form_PostItNote = Nothing : .Form_Reports = Nothing : .Form_SplashScreen = Nothing
         End With
         Captions.Clear()
+        If Folder IsNot Nothing Then Directory.Delete(Folder, True)
         Folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & Path.DirectorySeparatorChar
         Directory.CreateDirectory(Folder)
         Environment.CurrentDirectory = Folder
