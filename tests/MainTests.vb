@@ -1,10 +1,6 @@
 Imports App = WindowsApplication1.My.MyProject
 
 Public Class MainTests
-    Private Shared Function LastFields() As String()
-        Return LogLines().Last().Split("|"c)
-    End Function
-
     <Fact>
     Public Sub Start_LogsOpenAndShowsItInHistory()
         Run(Sub()

@@ -15,10 +15,10 @@ Public Class NoteTests
                              End Sub
                 attach("first", note.Button_AttachNote)
                 Assert.Equal("Alpha", note.Label_Note.Text)
-                Dim fields = LogLines().Last().Split("|"c)
+                Dim fields = LastFields()
                 Assert.Equal({"Alpha", "0", fields(2), "first"}, fields)
                 attach("second", note.Button_Plus1)
-                fields = LogLines().Last().Split("|"c)
+                fields = LastFields()
                 Assert.Equal({"Alpha", "1", fields(2), "second"}, fields)
                 attach("", note.Button_AttachNote)
                 Assert.Equal(4, LogLines().Length)

@@ -1,6 +1,9 @@
 Imports App = WindowsApplication1.My.MyProject
 
 Public Class ReportsTests
+    ''' <summary>The range line of a report run for the whole of 2 December.</summary>
+    Private Shared ReadOnly Range As String = "From: " & New Date(2026, 12, 2).ToString() & " To: " & New Date(2026, 12, 2, 23, 59, 59)
+
     ''' <summary>A log line as the panel writes it, on the given day of December 2026.</summary>
     Private Shared Function Click(label As String, quantity As Integer, day As Integer, hour As Integer, minute As Integer, Optional note As String = "") As String
         Return label & "|" & quantity & "|" & New Date(2026, 12, day, hour, minute, 0) & "|" & note
@@ -36,7 +39,7 @@ Public Class ReportsTests
                 report.Button_ReportRun.PerformClick()
                 Assert.Equal({"B|-1|   0 01:30:00|", "A|2|   0 00:30:00|"}, Rows(report))
                 Assert.Equal({"Total +   : 1", "Total days: 0", "Total time: 02:00:00"}, Totals(report))
-                Assert.Equal("From: " & New Date(2026, 12, 2).ToString() & " To: " & New Date(2026, 12, 2, 23, 59, 59), report.Label_ReportRange.Text)
+                Assert.Equal(Range, report.Label_ReportRange.Text)
             End Sub)
     End Sub
 
@@ -65,7 +68,7 @@ Public Class ReportsTests
                                  Return File.ReadAllLines(Folder & "C:\CTClick\Report.txt")
                              End Function
                 Dim head = {"Computer: " & Environment.MachineName & "    User: " & Environment.UserName, "",
-                            "From: " & New Date(2026, 12, 2).ToString() & " To: " & New Date(2026, 12, 2, 23, 59, 59), ""}
+                            Range, ""}
                 Dim tail = {"", "Total +   : 1", "Total days: 0", "Total time: 00:30:00"}
                 report.Button_ReportRun.PerformClick()
                 Assert.Equal(head.Concat({"Label                             +    Days HH:MM:SS",

@@ -85,4 +85,8 @@ Public Module TestPanel
     Public Function LogLines() As String()
         Return File.ReadAllLines(Folder & "ClickLogs.csv")
     End Function
+
+    Public Function LastFields() As String()
+        Return LogLines().Last().Split("|"c)
+    End Function
 End Module
