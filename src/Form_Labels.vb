@@ -97,6 +97,7 @@ Public Class Form_Labels
             CheckedListBox_Labels.Items.Add(TextBoxLabel.Text)
             ' New labels always start ticked.
             CheckedListBox_Labels.SetItemCheckState(CheckedListBox_Labels.Items.Count - 1, CheckState.Checked)
+            CountTicked()
             TextBoxLabel.Text = ""
             TextBoxLabel.Select()
         End If
@@ -123,9 +124,11 @@ Public Class Form_Labels
 
             myWrite.Close()
             myWrite.Dispose()
+        Else
+            ' With every label removed the file is emptied, so the removed labels do not come back.
+            File.WriteAllText(Form_Main.gv_Path & "Labels.csv", "")
         End If
-        ' This runs even when the list is empty and nothing was written, so the main window still
-        ' refreshes from the file as it was.
+        ' This runs even when the list is empty, so the main window refreshes to no task buttons.
         Form_Main.CheckBox_Refresh.Checked = True
         Me.Close()
     End Sub

@@ -118,8 +118,8 @@ Public Class Form_Main
 
     Private Sub DockMain() 'Set the windows position to the lower right corner of the working area (the screen excluding the tool bar)
         Dim v_Rect = Screen.PrimaryScreen.WorkingArea
-        ' The form's bottom-right corner is put at the working area's width and height.
-        Me.Location = New Point(v_Rect.Width - Me.Width, v_Rect.Height - Me.Height)
+        ' The form's bottom-right corner is put at the working area's bottom-right corner.
+        Me.Location = New Point(v_Rect.Right - Me.Width, v_Rect.Bottom - Me.Height)
     End Sub
 
     'Handles the ability to click the text as well. The text will not automatically *check* the corresponding radio button
@@ -258,7 +258,14 @@ Public Class Form_Main
 
         ' Appends when the log exists and creates it otherwise. The file is opened and closed for
         ' every entry.
-        Dim objWriter As New System.IO.StreamWriter(path, fileExists)
+        Dim objWriter As System.IO.StreamWriter
+        Try
+            objWriter = New System.IO.StreamWriter(path, fileExists)
+        Catch ex As System.IO.IOException
+            ' A log held open by another program is not written, so the entry is not shown either.
+            MsgBox("This entry could not be written to the log." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "CTClick log")
+            Exit Sub
+        End Try
         ' Fields are label|quantity|time|note, with Date.Now formatted by the current culture. A
         ' label or note holding "|" adds an extra field.
         objWriter.Write(v_Button & "|" & v_Quantity & "|" & Date.Now & "|" & v_PostItNote)
@@ -378,11 +385,12 @@ Public Class Form_Main
             Form_Labels.CheckedListBox_Labels.Items.Clear()
             Dim v_Vals() As String
             RadioButtonsClear()
-            ' A line is read before EndOfStream is tested, so the file is expected to hold at
-            ' least one line.
-            Do
+            ' EndOfStream is tested before each line is read, so an empty file gives no labels.
+            Do Until v_objReader.EndOfStream
                 Dim v_Line = v_objReader.ReadLine
                 v_Vals = v_Line.Split("|")
+                ' A blank line, or one without "|", holds no label.
+                If v_Vals.Length < 2 Then Continue Do
                 Form_Labels.CheckedListBox_Labels.Items.Add(v_Vals(0))
                 ' Each line is "label|state". The state is applied as a CheckState (0 unchecked, 1
                 ' checked, 2 indeterminate), and any value above 0 gives the label a task button,
@@ -418,7 +426,7 @@ Public Class Form_Main
                     End If
                 End If
 
-            Loop Until v_objReader.EndOfStream
+            Loop
             ' In a single-line If the statements after the colon all belong to the Then part, so
             ' v_x drops to 3 only when more than 3 tasks were marked. The capped count then sizes
             ' the form.
@@ -469,7 +477,7 @@ Public Class Form_Main
         Dim v_Rect = Screen.PrimaryScreen.WorkingArea
         Form_PostItNote.Visible = True
         ' Places the note to the left of the docked panel, at the bottom of the working area.
-        Form_PostItNote.Location = New Point(v_Rect.Width - Form_PostItNote.Width - Me.Width, v_Rect.Height - Form_PostItNote.Height)
+        Form_PostItNote.Location = New Point(v_Rect.Right - Form_PostItNote.Width - Me.Width, v_Rect.Bottom - Form_PostItNote.Height)
 
     End Sub
 

@@ -17,7 +17,7 @@ Public Class Form_Options
         Dim lv_RegistryKey As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\CTCL\Options", True)
 
         If lv_RegistryKey Is Nothing Then
-          Registry.LocalMachine.CreateSubKey("Software\CTCL\Options\")
+          Registry.LocalMachine.CreateSubKey("Software\CTCL\Options\").Close()
           lv_RegistryKey = Registry.LocalMachine.OpenSubKey("Software\CTCL\Options", True)
         End If
 
@@ -57,6 +57,11 @@ Public Class Form_Options
   End Sub
 
   Private Sub Button_Save_Click(sender As System.Object, e As System.EventArgs) Handles Button_Save.Click
+    Try
       Call SaveSettings()
+    Catch ex As Exception When TypeOf ex Is Security.SecurityException OrElse TypeOf ex Is UnauthorizedAccessException
+      ' The options key is machine-wide, so a user without the right to write it is told so.
+      MsgBox("The setting could not be saved." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "CTClick options")
+    End Try
   End Sub
 End Class

@@ -117,8 +117,8 @@ Public Class Form_Reports
         ' The date comes from the date picker and the time of day from the time picker's text. The
         ' two are joined as text and converted back to a Date, so only the time part of the time
         ' picker matters.
-        Report_DateStart = "#" & Microsoft.VisualBasic.Left(DateTimePicker_ReportDateStart.Value, 11) & " " & DateTimePicker_ReportTimeStart.Text & "#"
-        Report_DateEnd = "#" & Microsoft.VisualBasic.Left(DateTimePicker_ReportDateEnd.Value, 11) & " " & DateTimePicker_ReportTimeEnd.Text & "#"
+        Report_DateStart = "#" & DateTimePicker_ReportDateStart.Value.ToShortDateString & " " & DateTimePicker_ReportTimeStart.Text & "#"
+        Report_DateEnd = "#" & DateTimePicker_ReportDateEnd.Value.ToShortDateString & " " & DateTimePicker_ReportTimeEnd.Text & "#"
         Dim LineStr As String = ""
         Dim AStr As String = ""
         OpenToClose = False
@@ -225,8 +225,8 @@ Public Class Form_Reports
         Dim Report_DateStart As Date
         Dim Report_DateEnd As Date
         LogFile = gv_Path & gv_TimeStampLogFile
-        Report_DateStart = "#" & Microsoft.VisualBasic.Left(DateTimePicker_ReportDateStart.Value, 11) & " " & DateTimePicker_ReportTimeStart.Text & "#"
-        Report_DateEnd = "#" & Microsoft.VisualBasic.Left(DateTimePicker_ReportDateEnd.Value, 11) & " " & DateTimePicker_ReportTimeEnd.Text & "#"
+        Report_DateStart = "#" & DateTimePicker_ReportDateStart.Value.ToShortDateString & " " & DateTimePicker_ReportTimeStart.Text & "#"
+        Report_DateEnd = "#" & DateTimePicker_ReportDateEnd.Value.ToShortDateString & " " & DateTimePicker_ReportTimeEnd.Text & "#"
         Dim LineStr As String = ""
         If System.IO.File.Exists(LogFile) Then
             ' Hiding the Note column here makes the export write the shorter summary layout.
@@ -257,7 +257,9 @@ Public Class Form_Reports
                         gv_Label(LabelIndex) = TSV_Line(0)
                         CurrentLabelIndex = LabelIndex
                     End If
-                    If LineCount > 1 Then
+                    ' A "CTClick open" line adds no time, so time while the program was closed is
+                    ' not counted, as in the full listing.
+                    If LineCount > 1 And TSV_Line(0) <> "CTClick open" Then
                         DiffTime = Date1.Ticks - PrevEventTime.Ticks  'work this out only on the second click onwards
                         ' Time since the previous in-range click goes to the previous label, which
                         ' was the activity running. For example, A at 09:00 then B at 09:20 gives
@@ -354,8 +356,8 @@ Public Class Form_Reports
         Dim Report_DateEnd As Date
         Dim LineString As String
         Dim FilePath As String
-        Report_DateStart = "#" & Microsoft.VisualBasic.Left(DateTimePicker_ReportDateStart.Value, 11) & " " & DateTimePicker_ReportTimeStart.Text & "#"
-        Report_DateEnd = "#" & Microsoft.VisualBasic.Left(DateTimePicker_ReportDateEnd.Value, 11) & " " & DateTimePicker_ReportTimeEnd.Text & "#"
+        Report_DateStart = "#" & DateTimePicker_ReportDateStart.Value.ToShortDateString & " " & DateTimePicker_ReportTimeStart.Text & "#"
+        Report_DateEnd = "#" & DateTimePicker_ReportDateEnd.Value.ToShortDateString & " " & DateTimePicker_ReportTimeEnd.Text & "#"
         LineString = "From: " & Report_DateStart.ToString.Trim("#") & " To: " & Report_DateEnd.ToString.Trim("#")
         Dim FileName As String = gv_Path & gv_ReportName
         Dim S1 As String
@@ -408,7 +410,7 @@ Public Class Form_Reports
                     Call Process.Start(S1, "Notepad.EXE")
                 End If
             Catch ex As Exception
-
+                MsgBox("The report could not be written or opened." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "CTClick report")
             End Try
         End If
     End Sub

@@ -31,6 +31,15 @@ Public Class LabelsTests
                 Assert.Equal({"Alpha", "Gamma", ""}, {main.RadioButton1.Text, main.RadioButton2.Text, main.RadioButton3.Text})
                 Assert.False(main.RadioButton3.Visible)
                 Assert.True(labels.IsDisposed)
+                main.LabelsToolStripMenuItem.PerformClick()
+                list = App.Forms.Form_Labels.CheckedListBox_Labels
+                Do While list.Items.Count > 0
+                    list.SelectedIndex = 0
+                    App.Forms.Form_Labels.Button_Remove.PerformClick()
+                Loop
+                App.Forms.Form_Labels.Button_Save.PerformClick()
+                Assert.Empty(File.ReadAllLines(Folder & "Labels.csv"))
+                Assert.False(main.RadioButton1.Visible)
             End Sub)
     End Sub
 End Class

@@ -30,6 +30,12 @@ Public Class MainTests
                 Assert.Equal("Beta", main.Label_CurrentTask.Text)
                 Assert.StartsWith(" ", main.ListBox_History.Items(0).ToString())
                 Assert.EndsWith(" Beta", main.ListBox_History.Items(0).ToString())
+                Using File.Open(Folder & "ClickLogs.csv", FileMode.Open, FileAccess.Read, FileShare.None)
+                    main.RadioButton1.Checked = True
+                End Using
+                Assert.Equal({"CTClick log"}, Captions)
+                Assert.Equal(3, LogLines().Length)
+                Assert.Equal("Beta", main.Label_CurrentTask.Text)
             End Sub)
     End Sub
 

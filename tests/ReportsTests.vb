@@ -40,6 +40,21 @@ Public Class ReportsTests
                 Assert.Equal({"B|-1|   0 01:30:00|", "A|2|   0 00:30:00|"}, Rows(report))
                 Assert.Equal({"Total +   : 1", "Total days: 0", "Total time: 02:00:00"}, Totals(report))
                 Assert.Equal(Range, report.Label_ReportRange.Text)
+                Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                Try
+                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                    ' The date pickers keep a time of day, as the period buttons leave them.
+                    report.DateTimePicker_ReportDateStart.Value = New Date(2026, 12, 2, 17, 0, 0)
+                    report.DateTimePicker_ReportDateEnd.Value = New Date(2026, 12, 2, 17, 0, 0)
+                    report.Button_ReportRun.PerformClick()
+                    Assert.Equal({"B|-1|   0 01:30:00|", "A|2|   0 00:30:00|"}, Rows(report))
+                Finally
+                    Threading.Thread.CurrentThread.CurrentCulture = culture
+                End Try
+                report = OpenReport(Click("A", 0, 2, 9, 0), Click("CTClick open", 0, 2, 10, 0), Click("B", 1, 2, 10, 30), Click("A", 0, 2, 11, 0))
+                report.Button_ReportRun.PerformClick()
+                Assert.Equal({"B|1|   0 00:30:00|", "A|0|   0 00:00:00|"}, Rows(report))
+                Assert.Equal({"Total +   : 1", "Total days: 0", "Total time: 00:30:00"}, Totals(report))
             End Sub)
     End Sub
 
