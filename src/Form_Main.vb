@@ -33,7 +33,7 @@ Public Class Form_Main
 
     '*Main Form Functions
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Test to see if the program folder exists
         If Not System.IO.Directory.Exists(gv_Path) Then
             System.IO.Directory.CreateDirectory(gv_Path)
@@ -82,12 +82,12 @@ Public Class Form_Main
 
     End Sub
 
-    Private Sub Form1_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
+    Private Sub Form_Main_Close(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.FormClosed
         TimeStamp("CTClick close", 0, " ", "")
         Form_Licence.SaveLastUsed()
     End Sub
 
-    Private Sub Form1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter 'Show the full form and redock
+    Private Sub Form_Main_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter 'Show the full form and redock
         ' DockMain follows because the larger size would otherwise run past the bottom right of
         ' the screen.
         Me.Size = Me.MaximumSize
@@ -95,7 +95,7 @@ Public Class Form_Main
         DockMain()
     End Sub
 
-    Private Sub Form1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
+    Private Sub Form_Main_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
         Dim v_rect As New Rectangle(Me.PointToScreen(Me.Location), Me.Size) 'hide the tool strip hide it and redock
         Dim v_MouseLocation = Cursor.Position
         SetLastSelectedTicks()

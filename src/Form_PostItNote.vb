@@ -19,13 +19,13 @@ Public Class Form_PostItNote
     ''' <summary>
     ''' This runs on FormClosed and keeps the text in gv_PostItNote so the next Load restores it.
     ''' </summary>
-    Private Sub Form_PostItNote_Load(sender As System.Object, e As System.EventArgs) Handles Me.FormClosed
+    Private Sub Form_PostItNote_FormClosed(sender As System.Object, e As System.EventArgs) Handles Me.FormClosed
         Form_Main.gv_PostItNote = TextBox_PostItNote.Text
         Me.Visible = False
         
     End Sub
 
-    Private Sub Form_PostItNote_Load_1(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Form_PostItNote_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Me.TextBox_PostItNote.Text = Form_Main.gv_PostItNote
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class Form_Reports
     Dim gv_TimeStampLogFile As String = "ClickLogs.csv"
     Dim gv_ReportName As String = "Report.txt"
 
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form_Reports_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call JustToday()
     End Sub
 
