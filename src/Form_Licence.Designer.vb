@@ -26,19 +26,19 @@ Partial Class Form_Licence
         Me.GroupBox_ProLicence = New System.Windows.Forms.GroupBox()
         Me.Button_Settings_Clear = New System.Windows.Forms.Button()
         Me.TextBox_CodePt5 = New System.Windows.Forms.TextBox()
-        Me.Labe_CodePt5 = New System.Windows.Forms.Label()
+        Me.Label_CodePt5 = New System.Windows.Forms.Label()
         Me.Label_Info_Version3 = New System.Windows.Forms.Label()
         Me.Button_GoToWebSite = New System.Windows.Forms.Button()
         Me.Label_PCIDCodeNote = New System.Windows.Forms.Label()
         Me.Button_Settings_Authorise = New System.Windows.Forms.Button()
         Me.Label_Settings_PCIdentityCode = New System.Windows.Forms.Label()
         Me.TextBox_CodePt4 = New System.Windows.Forms.TextBox()
-        Me.Labe_CodePt3 = New System.Windows.Forms.Label()
+        Me.Label_CodePt3 = New System.Windows.Forms.Label()
         Me.Label_ThisPc = New System.Windows.Forms.Label()
         Me.TextBox_CodePt3 = New System.Windows.Forms.TextBox()
         Me.TextBox_CodePt1 = New System.Windows.Forms.TextBox()
-        Me.Labe_CodePt2 = New System.Windows.Forms.Label()
-        Me.Labe_CodePt1 = New System.Windows.Forms.Label()
+        Me.Label_CodePt2 = New System.Windows.Forms.Label()
+        Me.Label_CodePt1 = New System.Windows.Forms.Label()
         Me.TextBox_CodePt2 = New System.Windows.Forms.TextBox()
         Me.Button_PelriLio_Website = New System.Windows.Forms.Button()
         Me.Label_Version = New System.Windows.Forms.Label()
@@ -50,19 +50,19 @@ Partial Class Form_Licence
         Me.GroupBox_ProLicence.BackColor = System.Drawing.Color.Transparent
         Me.GroupBox_ProLicence.Controls.Add(Me.Button_Settings_Clear)
         Me.GroupBox_ProLicence.Controls.Add(Me.TextBox_CodePt5)
-        Me.GroupBox_ProLicence.Controls.Add(Me.Labe_CodePt5)
+        Me.GroupBox_ProLicence.Controls.Add(Me.Label_CodePt5)
         Me.GroupBox_ProLicence.Controls.Add(Me.Label_Info_Version3)
         Me.GroupBox_ProLicence.Controls.Add(Me.Button_GoToWebSite)
         Me.GroupBox_ProLicence.Controls.Add(Me.Label_PCIDCodeNote)
         Me.GroupBox_ProLicence.Controls.Add(Me.Button_Settings_Authorise)
         Me.GroupBox_ProLicence.Controls.Add(Me.Label_Settings_PCIdentityCode)
         Me.GroupBox_ProLicence.Controls.Add(Me.TextBox_CodePt4)
-        Me.GroupBox_ProLicence.Controls.Add(Me.Labe_CodePt3)
+        Me.GroupBox_ProLicence.Controls.Add(Me.Label_CodePt3)
         Me.GroupBox_ProLicence.Controls.Add(Me.Label_ThisPc)
         Me.GroupBox_ProLicence.Controls.Add(Me.TextBox_CodePt3)
         Me.GroupBox_ProLicence.Controls.Add(Me.TextBox_CodePt1)
-        Me.GroupBox_ProLicence.Controls.Add(Me.Labe_CodePt2)
-        Me.GroupBox_ProLicence.Controls.Add(Me.Labe_CodePt1)
+        Me.GroupBox_ProLicence.Controls.Add(Me.Label_CodePt2)
+        Me.GroupBox_ProLicence.Controls.Add(Me.Label_CodePt1)
         Me.GroupBox_ProLicence.Controls.Add(Me.TextBox_CodePt2)
         Me.GroupBox_ProLicence.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox_ProLicence.Location = New System.Drawing.Point(12, 71)
@@ -91,15 +91,15 @@ Partial Class Form_Licence
         Me.TextBox_CodePt5.Size = New System.Drawing.Size(45, 22)
         Me.TextBox_CodePt5.TabIndex = 9
         '
-        'Labe_CodePt5
+        'Label_CodePt5
         '
-        Me.Labe_CodePt5.AutoSize = True
-        Me.Labe_CodePt5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Labe_CodePt5.Location = New System.Drawing.Point(262, 77)
-        Me.Labe_CodePt5.Name = "Labe_CodePt5"
-        Me.Labe_CodePt5.Size = New System.Drawing.Size(15, 20)
-        Me.Labe_CodePt5.TabIndex = 79
-        Me.Labe_CodePt5.Text = "-"
+        Me.Label_CodePt5.AutoSize = True
+        Me.Label_CodePt5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label_CodePt5.Location = New System.Drawing.Point(262, 77)
+        Me.Label_CodePt5.Name = "Label_CodePt5"
+        Me.Label_CodePt5.Size = New System.Drawing.Size(15, 20)
+        Me.Label_CodePt5.TabIndex = 79
+        Me.Label_CodePt5.Text = "-"
         '
         'Label_Info_Version3
         '
@@ -160,15 +160,15 @@ Partial Class Form_Licence
         Me.TextBox_CodePt4.Size = New System.Drawing.Size(45, 22)
         Me.TextBox_CodePt4.TabIndex = 7
         '
-        'Labe_CodePt3
+        'Label_CodePt3
         '
-        Me.Labe_CodePt3.AutoSize = True
-        Me.Labe_CodePt3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Labe_CodePt3.Location = New System.Drawing.Point(197, 77)
-        Me.Labe_CodePt3.Name = "Labe_CodePt3"
-        Me.Labe_CodePt3.Size = New System.Drawing.Size(15, 20)
-        Me.Labe_CodePt3.TabIndex = 6
-        Me.Labe_CodePt3.Text = "-"
+        Me.Label_CodePt3.AutoSize = True
+        Me.Label_CodePt3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label_CodePt3.Location = New System.Drawing.Point(197, 77)
+        Me.Label_CodePt3.Name = "Label_CodePt3"
+        Me.Label_CodePt3.Size = New System.Drawing.Size(15, 20)
+        Me.Label_CodePt3.TabIndex = 6
+        Me.Label_CodePt3.Text = "-"
         '
         'Label_ThisPc
         '
@@ -198,25 +198,25 @@ Partial Class Form_Licence
         Me.TextBox_CodePt1.Size = New System.Drawing.Size(45, 22)
         Me.TextBox_CodePt1.TabIndex = 1
         '
-        'Labe_CodePt2
+        'Label_CodePt2
         '
-        Me.Labe_CodePt2.AutoSize = True
-        Me.Labe_CodePt2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Labe_CodePt2.Location = New System.Drawing.Point(131, 77)
-        Me.Labe_CodePt2.Name = "Labe_CodePt2"
-        Me.Labe_CodePt2.Size = New System.Drawing.Size(15, 20)
-        Me.Labe_CodePt2.TabIndex = 4
-        Me.Labe_CodePt2.Text = "-"
+        Me.Label_CodePt2.AutoSize = True
+        Me.Label_CodePt2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label_CodePt2.Location = New System.Drawing.Point(131, 77)
+        Me.Label_CodePt2.Name = "Label_CodePt2"
+        Me.Label_CodePt2.Size = New System.Drawing.Size(15, 20)
+        Me.Label_CodePt2.TabIndex = 4
+        Me.Label_CodePt2.Text = "-"
         '
-        'Labe_CodePt1
+        'Label_CodePt1
         '
-        Me.Labe_CodePt1.AutoSize = True
-        Me.Labe_CodePt1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Labe_CodePt1.Location = New System.Drawing.Point(66, 77)
-        Me.Labe_CodePt1.Name = "Labe_CodePt1"
-        Me.Labe_CodePt1.Size = New System.Drawing.Size(15, 20)
-        Me.Labe_CodePt1.TabIndex = 2
-        Me.Labe_CodePt1.Text = "-"
+        Me.Label_CodePt1.AutoSize = True
+        Me.Label_CodePt1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label_CodePt1.Location = New System.Drawing.Point(66, 77)
+        Me.Label_CodePt1.Name = "Label_CodePt1"
+        Me.Label_CodePt1.Size = New System.Drawing.Size(15, 20)
+        Me.Label_CodePt1.TabIndex = 2
+        Me.Label_CodePt1.Text = "-"
         '
         'TextBox_CodePt2
         '
@@ -273,19 +273,19 @@ Partial Class Form_Licence
     Friend WithEvents GroupBox_ProLicence As System.Windows.Forms.GroupBox
     Friend WithEvents Button_Settings_Clear As System.Windows.Forms.Button
     Friend WithEvents TextBox_CodePt5 As System.Windows.Forms.TextBox
-    Friend WithEvents Labe_CodePt5 As System.Windows.Forms.Label
+    Friend WithEvents Label_CodePt5 As System.Windows.Forms.Label
     Friend WithEvents Label_Info_Version3 As System.Windows.Forms.Label
     Friend WithEvents Button_GoToWebSite As System.Windows.Forms.Button
     Friend WithEvents Label_PCIDCodeNote As System.Windows.Forms.Label
     Friend WithEvents Button_Settings_Authorise As System.Windows.Forms.Button
     Friend WithEvents Label_Settings_PCIdentityCode As System.Windows.Forms.Label
     Friend WithEvents TextBox_CodePt4 As System.Windows.Forms.TextBox
-    Friend WithEvents Labe_CodePt3 As System.Windows.Forms.Label
+    Friend WithEvents Label_CodePt3 As System.Windows.Forms.Label
     Friend WithEvents Label_ThisPc As System.Windows.Forms.Label
     Friend WithEvents TextBox_CodePt3 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox_CodePt1 As System.Windows.Forms.TextBox
-    Friend WithEvents Labe_CodePt2 As System.Windows.Forms.Label
-    Friend WithEvents Labe_CodePt1 As System.Windows.Forms.Label
+    Friend WithEvents Label_CodePt2 As System.Windows.Forms.Label
+    Friend WithEvents Label_CodePt1 As System.Windows.Forms.Label
     Friend WithEvents TextBox_CodePt2 As System.Windows.Forms.TextBox
     Friend WithEvents Button_PelriLio_Website As System.Windows.Forms.Button
     Friend WithEvents Label_Version As System.Windows.Forms.Label

@@ -23,7 +23,7 @@ Partial Class Form_PostItNote
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.TextBox_PostItNote = New System.Windows.Forms.TextBox()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button_Clear = New System.Windows.Forms.Button()
         Me.Button_AttachNote = New System.Windows.Forms.Button()
         Me.Button_Plus1 = New System.Windows.Forms.Button()
         Me.Label_Note = New System.Windows.Forms.Label()
@@ -41,15 +41,15 @@ Partial Class Form_PostItNote
         Me.TextBox_PostItNote.Size = New System.Drawing.Size(309, 22)
         Me.TextBox_PostItNote.TabIndex = 0
         '
-        'Button1
+        'Button_Clear
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Button1.Image = My.Resources.Resources.BtnDelete
-        Me.Button1.Location = New System.Drawing.Point(12, 63)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(65, 44)
-        Me.Button1.TabIndex = 11
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button_Clear.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Button_Clear.Image = My.Resources.Resources.BtnDelete
+        Me.Button_Clear.Location = New System.Drawing.Point(12, 63)
+        Me.Button_Clear.Name = "Button_Clear"
+        Me.Button_Clear.Size = New System.Drawing.Size(65, 44)
+        Me.Button_Clear.TabIndex = 11
+        Me.Button_Clear.UseVisualStyleBackColor = True
         '
         'Button_AttachNote
         '
@@ -86,7 +86,7 @@ Partial Class Form_PostItNote
         Me.ClientSize = New System.Drawing.Size(334, 109)
         Me.Controls.Add(Me.Label_Note)
         Me.Controls.Add(Me.Button_Plus1)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button_Clear)
         Me.Controls.Add(Me.Button_AttachNote)
         Me.Controls.Add(Me.TextBox_PostItNote)
         Me.MaximizeBox = False
@@ -101,7 +101,7 @@ Partial Class Form_PostItNote
     End Sub
     Friend WithEvents TextBox_PostItNote As System.Windows.Forms.TextBox
     Friend WithEvents Button_AttachNote As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button_Clear As System.Windows.Forms.Button
     Friend WithEvents Button_Plus1 As System.Windows.Forms.Button
     Friend WithEvents Label_Note As System.Windows.Forms.Label
 End Class

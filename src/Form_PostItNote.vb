@@ -1,6 +1,6 @@
 Public Class Form_PostItNote
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub Button_Clear_Click(sender As System.Object, e As System.EventArgs) Handles Button_Clear.Click
         Me.TextBox_PostItNote.Text = ""
     End Sub
 

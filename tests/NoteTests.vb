@@ -24,7 +24,7 @@ Public Class NoteTests
                 Assert.Equal(4, LogLines().Length)
                 main.Button_PostItNote.PerformClick()
                 note.TextBox_PostItNote.Text = "third"
-                note.Button1.PerformClick()
+                note.Button_Clear.PerformClick()
                 Assert.Equal("", note.TextBox_PostItNote.Text)
             End Sub)
     End Sub

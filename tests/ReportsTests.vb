@@ -12,7 +12,7 @@ Public Class ReportsTests
     ''' <summary>Opens the report from the panel's menu on the given log, for the whole of 2 December.</summary>
     Private Shared Function OpenReport(ParamArray log() As String) As WindowsApplication1.Form_Reports
         File.WriteAllLines(Folder & "C:\CTClick\ClickLogs.csv", log)
-        App.Forms.Form_Main.ToolStripMenuItem1.PerformClick()
+        App.Forms.Form_Main.ReportToolStripMenuItem.PerformClick()
         Dim report = App.Forms.Form_Reports
         report.DateTimePicker_ReportDateStart.Value = New Date(2026, 12, 2)
         report.DateTimePicker_ReportDateEnd.Value = New Date(2026, 12, 2)
@@ -100,7 +100,7 @@ Public Class ReportsTests
     Public Sub PeriodButtons_SetThePickers()
         Run(Sub()
                 Start()
-                App.Forms.Form_Main.ToolStripMenuItem1.PerformClick()
+                App.Forms.Form_Main.ReportToolStripMenuItem.PerformClick()
                 Dim report = App.Forms.Form_Reports
                 Dim today = Date.Today
                 Dim period = Sub(button As Button, startDay As Integer, endDay As Integer, endTime As TimeSpan)
