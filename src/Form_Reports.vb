@@ -94,33 +94,19 @@ Public Class Form_Reports
         Dim CurrentEventTime As Date
         Dim PlusCount As Integer
         Dim TotalTime As Long
-        Dim SinceLastTime As Boolean
         Dim TSV_Line() As String
         Dim LogFile As String
         Dim Report_DateStart As Date
         Dim Report_DateEnd As Date
-        Dim gv_Label(100) As String
-        Dim gv_LabelIndex As Short
-        Dim gv_Plus(100) As Short
-        Dim gv_Time(100) As Long
-        Dim gv_Note(100) As String
-        Dim CurrentLabelIndex As Short
         LogFile = gv_Path & gv_TimeStampLogFile
-        SinceLastTime = False
-        Dim DisplayNote As String
-        gv_LabelIndex = 0 'The number of labels saved so far
-        CurrentLabelIndex = 0
         PlusCount = 0
         TotalTime = 0
-        DisplayNote = ""
         TS1 = Nothing
         ' The date comes from the date picker and the time of day from the time picker's text. The
         ' two are joined as text and converted back to a Date, so only the time part of the time
         ' picker matters.
         Report_DateStart = "#" & DateTimePicker_ReportDateStart.Value.ToShortDateString & " " & DateTimePicker_ReportTimeStart.Text & "#"
         Report_DateEnd = "#" & DateTimePicker_ReportDateEnd.Value.ToShortDateString & " " & DateTimePicker_ReportTimeEnd.Text & "#"
-        Dim LineStr As String = ""
-        Dim AStr As String = ""
         OpenToClose = False
         If System.IO.File.Exists(LogFile) Then
             ' The visible Note column also tells the Notepad export which header and row layout to
@@ -200,23 +186,16 @@ Public Class Form_Reports
         Dim TS1 As TimeSpan
         Dim DiffTime As Long
         Dim Date1 As Date
-        Dim CurrentLabel As String = ""
-        Dim PreviousLabel As String
         Dim LabelIndex As Short = 0
-        Dim sLabel As String
         Dim CurrentLabelIndex As Short
-        Dim gv_Label(100) As String
-        Dim gv_LabelIndex As Short
-        Dim gv_Plus(100) As Short
-        Dim gv_Time(100) As Long
-        Dim gv_Note(100) As String
+        Dim LabelNames(100) As String
+        Dim LabelPlus(100) As Short
+        Dim LabelTime(100) As Long
         Dim LineCount As Integer = 0
-        Dim DisplayLine As String = ""
         Dim PreviousLabelIndex As Short
         Dim PrevEventTime As Date
         Dim TotalPlus As Integer
         Dim TotalTime As Long
-        Dim DisplayNote As String
         Dim TSV_Line() As String
         CurrentLabelIndex = 0
         'AStr is used as a workplace for parts of the string
@@ -246,7 +225,7 @@ Public Class Form_Reports
                         ' label is not found yet.
                         CurrentLabelIndex = 0
                         For i = 1 To LabelIndex
-                            If TSV_Line(0) = gv_Label(i) Then
+                            If TSV_Line(0) = LabelNames(i) Then
                                 CurrentLabelIndex = i
                                 Exit For
                             End If
@@ -254,7 +233,7 @@ Public Class Form_Reports
                     End If
                     If CurrentLabelIndex = 0 Then
                         LabelIndex = LabelIndex + 1
-                        gv_Label(LabelIndex) = TSV_Line(0)
+                        LabelNames(LabelIndex) = TSV_Line(0)
                         CurrentLabelIndex = LabelIndex
                     End If
                     ' A "CTClick open" line adds no time, so time while the program was closed is
@@ -264,14 +243,13 @@ Public Class Form_Reports
                         ' Time since the previous in-range click goes to the previous label, which
                         ' was the activity running. For example, A at 09:00 then B at 09:20 gives
                         ' A 20 minutes.
-                        gv_Time(PreviousLabelIndex) = gv_Time(PreviousLabelIndex) + DiffTime
+                        LabelTime(PreviousLabelIndex) = LabelTime(PreviousLabelIndex) + DiffTime
                         If CDbl(TSV_Line(1)) <> 0 Then
                             ' The + value goes to the label of the current line.
-                            gv_Plus(CurrentLabelIndex) = gv_Plus(CurrentLabelIndex) + CDbl(TSV_Line(1))
+                            LabelPlus(CurrentLabelIndex) = LabelPlus(CurrentLabelIndex) + CDbl(TSV_Line(1))
                         End If
                     End If
                     PrevEventTime = Date1
-                    CurrentLabel = TSV_Line(0)
                     PreviousLabelIndex = CurrentLabelIndex
                 End If
                 If str.EndOfStream Then
@@ -285,39 +263,37 @@ Public Class Form_Reports
             AStr = "From: " & Report_DateStart.ToString.Trim("#") & " To: " & Report_DateEnd.ToString.Trim("#")
             LineStr = AStr
             'Add the summary row for each label
-            Dim LabelName As Boolean
+            Dim ShowLabel As Boolean
 
             ' With no line in range, the grid is left empty, but the range and total labels keep
             ' their earlier text.
             If LabelIndex > 0 Then
-                sLabel = vbTab
-
                 Label_ReportRange.Text = LineStr
 
                 For i = 1 To LabelIndex
-                    LabelName = False
+                    ShowLabel = False
                     ' A label is shown only when it appears in Form_Labels' list and is checked
                     ' there. Labels missing from the list stay hidden.
                     For j = 0 To Form_Labels.CheckedListBox_Labels.Items.Count - 1
-                        If Form_Labels.CheckedListBox_Labels.Items(j) = gv_Label(i) Then
+                        If Form_Labels.CheckedListBox_Labels.Items(j) = LabelNames(i) Then
                             If Not (Form_Labels.CheckedListBox_Labels.GetItemCheckState(j) = CheckState.Checked) Then
                                 Exit For 'The current label is not checked so out of the j loop
                             Else
-                                LabelName = True 'The current label is set to be displayed
+                                ShowLabel = True 'The current label is set to be displayed
                                 Exit For
                             End If
                         End If
                     Next
 
-                    If LabelName Then
-                        TS1 = TimeSpan.FromTicks(gv_Time(i))
+                    If ShowLabel Then
+                        TS1 = TimeSpan.FromTicks(LabelTime(i))
                         ' Totals include only the labels that are shown.
-                        TotalTime = TotalTime + gv_Time(i)
-                        TotalPlus = TotalPlus + gv_Plus(i)
+                        TotalTime = TotalTime + LabelTime(i)
+                        TotalPlus = TotalPlus + LabelPlus(i)
                         ' Days are padded to four characters and the other parts to two digits, so
                         ' the text sorts in duration order. For example, "   1 02:00:00" sorts
                         ' above "   0 23:00:00".
-                        DataGridView_Report.Rows.Add(gv_Label(i), gv_Plus(i), TS1.Days.ToString.PadLeft(4, " ") & " " & TS1.Hours.ToString.PadLeft(2, "0") & ":" & TS1.Minutes.ToString.PadLeft(2, "0") & ":" & TS1.Seconds.ToString.PadLeft(2, "0"))
+                        DataGridView_Report.Rows.Add(LabelNames(i), LabelPlus(i), TS1.Days.ToString.PadLeft(4, " ") & " " & TS1.Hours.ToString.PadLeft(2, "0") & ":" & TS1.Minutes.ToString.PadLeft(2, "0") & ":" & TS1.Seconds.ToString.PadLeft(2, "0"))
                     End If
                 Next
                 ' The sort compares the Time cell as text, which relies on the fixed-width format
@@ -355,16 +331,14 @@ Public Class Form_Reports
         Dim Report_DateStart As Date
         Dim Report_DateEnd As Date
         Dim LineString As String
-        Dim FilePath As String
         Report_DateStart = "#" & DateTimePicker_ReportDateStart.Value.ToShortDateString & " " & DateTimePicker_ReportTimeStart.Text & "#"
         Report_DateEnd = "#" & DateTimePicker_ReportDateEnd.Value.ToShortDateString & " " & DateTimePicker_ReportTimeEnd.Text & "#"
         LineString = "From: " & Report_DateStart.ToString.Trim("#") & " To: " & Report_DateEnd.ToString.Trim("#")
         Dim FileName As String = gv_Path & gv_ReportName
-        Dim S1 As String
-        Dim S2 As String
-        Dim LastPlus As String
-        Dim LastTime As String
-        Dim Note As String
+        Dim NoteText As String
+        Dim PlusText As String
+        Dim LabelText As String
+        Dim TimeText As String
         ' The header written below depends on whether the Note column is visible, so the file
         ' matches the report last run.
         If DataGridView_Report.RowCount > -1 Then
@@ -383,19 +357,19 @@ Public Class Form_Reports
                 For i = 0 To DataGridView_Report.RowCount - 1
                     ' The label is padded to 30 characters and the + value right-aligned in 5, so
                     ' the rows line up under the header.
-                    LastTime = DataGridView_Report(0, i).Value.ToString.PadRight(30)
-                    LastPlus = DataGridView_Report(1, i).Value.ToString.PadLeft(5)
-                    Note = DataGridView_Report(2, i).Value.ToString
+                    LabelText = DataGridView_Report(0, i).Value.ToString.PadRight(30)
+                    PlusText = DataGridView_Report(1, i).Value.ToString.PadLeft(5)
+                    TimeText = DataGridView_Report(2, i).Value.ToString
                     If DataGridView_Report.Columns(3).Visible Then
                         ' Rows added without a note have an empty Note cell.
                         If DataGridView_Report(3, i).Value IsNot Nothing Then
-                            S2 = DataGridView_Report(3, i).Value.ToString
+                            NoteText = DataGridView_Report(3, i).Value.ToString
                         Else
-                            S2 = ""
+                            NoteText = ""
                         End If
-                        sw.WriteLine(LastTime & LastPlus & "    " & Note & "   " & S2)
+                        sw.WriteLine(LabelText & PlusText & "    " & TimeText & "   " & NoteText)
                     Else
-                        sw.WriteLine(LastTime & LastPlus & "    " & Note)
+                        sw.WriteLine(LabelText & PlusText & "    " & TimeText)
                     End If
                 Next
                 sw.WriteLine()
@@ -404,10 +378,9 @@ Public Class Form_Reports
                 sw.WriteLine(Label_ReportTotalTime.Text)
                 sw.Close()
                 sw.Dispose()
-                S1 = gv_Path & gv_ReportName
-                If System.IO.File.Exists(S1) Then
+                If System.IO.File.Exists(FileName) Then
                     ' Opens the saved report after it has been written.
-                    Call Process.Start(S1, "Notepad.EXE")
+                    Call Process.Start(FileName, "Notepad.EXE")
                 End If
             Catch ex As Exception
                 MsgBox("The report could not be written or opened." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "CTClick report")
