@@ -473,7 +473,7 @@ Public Class Form_Main
     End Sub
 
     Private Sub Button_PostItNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_PostItNote.Click
-        Form_PostItNote.Label_Note.Text = (Label_CurrentTask.Text)
+        Form_PostItNote.Label_Note.Text = Label_CurrentTask.Text
         Dim v_Rect = Screen.PrimaryScreen.WorkingArea
         Form_PostItNote.Visible = True
         ' Places the note to the left of the docked panel, at the bottom of the working area.
@@ -504,7 +504,7 @@ Public Class Form_Main
         If Form_Options.NumericUpDown_FlashAlertMinutes.Value > 0 Then 'greater than zero turn on
             ' One tick is 100 ns, so a minute is 600,000,000 ticks and 5 minutes is 3,000,000,000.
             ' Past that the colour toggles on each 700 ms timer tick, making the form flash red.
-            If (Date.Now.Ticks - gv_LastSelectedTicks) > Form_Options.NumericUpDown_FlashAlertMinutes.Value * 600000000 Then 'convert minutes to ticks
+            If (Date.Now.Ticks - gv_LastSelectedTicks) > Form_Options.NumericUpDown_FlashAlertMinutes.Value * TimeSpan.TicksPerMinute Then 'convert minutes to ticks
                 If Me.BackColor = Color.FromKnownColor(System.Drawing.KnownColor.Control) Then
                     Me.BackColor = Color.Red
                 Else

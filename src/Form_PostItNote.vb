@@ -5,14 +5,14 @@ Public Class Form_PostItNote
     End Sub
 
     Private Sub Button_AttachNote_Click(sender As System.Object, e As System.EventArgs) Handles Button_AttachNote.Click
-        ' "0" marks a plain note and "1" a plus-one.
-        Call Form_Main.AttachNote(Me.TextBox_PostItNote.Text, "0")
+        ' 0 marks a plain note and 1 a plus-one.
+        Call Form_Main.AttachNote(Me.TextBox_PostItNote.Text, 0)
         ' Hiding does not raise FormClosed, so gv_PostItNote is not updated here.
         Me.Visible = False
     End Sub
 
     Private Sub Button_Plus1_Click(sender As System.Object, e As System.EventArgs) Handles Button_Plus1.Click
-        Call Form_Main.AttachNote(Me.TextBox_PostItNote.Text, "1")
+        Call Form_Main.AttachNote(Me.TextBox_PostItNote.Text, 1)
         Me.Visible = False
     End Sub
 

@@ -148,7 +148,7 @@ Public Class Form_Reports
                         PlusCount = PlusCount + CDbl(TSV_Line(1))
                         PrevEventTime = CurrentEventTime
                         'Add row to the grid
-                        If TSV_Line.Count > (3) Then
+                        If TSV_Line.Count > 3 Then
                             DataGridView_Report.Rows.Add(TSV_Line(0), TSV_Line(1), TSV_Line(2), TSV_Line(3))
                         Else
                             DataGridView_Report.Rows.Add(TSV_Line(0), TSV_Line(1), TSV_Line(2))
