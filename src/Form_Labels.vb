@@ -107,27 +107,23 @@ Public Class Form_Labels
 
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         'save the labels
-        If CheckedListBox_Labels.Items.Count > 0 Then
-            Dim myFile As String
-            Dim myWrite As StreamWriter
+        Dim myFile As String
+        Dim myWrite As StreamWriter
 
-            myFile = Form_Main.gv_Path & "Labels.csv"
-            ' False overwrites any earlier Labels.csv rather than adding to it.
-            myWrite = New StreamWriter(myFile, False)
+        myFile = Form_Main.gv_Path & "Labels.csv"
+        ' False overwrites any earlier Labels.csv rather than adding to it. With every label
+        ' removed nothing is written, so the file is left empty and the labels do not come back.
+        myWrite = New StreamWriter(myFile, False)
 
-            For counter As Integer = 0 To CheckedListBox_Labels.Items.Count - 1
-                ' Each line is the label, a "|", then the check state as a number, which is what a
-                ' later read of Labels.csv has to split on.
-                myWrite.Write(CheckedListBox_Labels.Items(counter) & "|" & CheckedListBox_Labels.GetItemCheckState(counter))
-                myWrite.WriteLine()
-            Next
+        For counter As Integer = 0 To CheckedListBox_Labels.Items.Count - 1
+            ' Each line is the label, a "|", then the check state as a number, which is what a
+            ' later read of Labels.csv has to split on.
+            myWrite.Write(CheckedListBox_Labels.Items(counter) & "|" & CheckedListBox_Labels.GetItemCheckState(counter))
+            myWrite.WriteLine()
+        Next
 
-            myWrite.Close()
-            myWrite.Dispose()
-        Else
-            ' With every label removed the file is emptied, so the removed labels do not come back.
-            File.WriteAllText(Form_Main.gv_Path & "Labels.csv", "")
-        End If
+        myWrite.Close()
+        myWrite.Dispose()
         ' This runs even when the list is empty, so the main window refreshes to no task buttons.
         Form_Main.CheckBox_Refresh.Checked = True
         Me.Close()
