@@ -2,6 +2,13 @@ Imports Microsoft.Win32
 
 Public Class Form_Options
 
+    ' Closing the window disposes it; the new one that My.Forms makes for the idle flash's timer is never
+    ' shown, so it reads the saved delay here.
+    Public Sub New()
+        InitializeComponent()
+        Call LoadSettings()
+    End Sub
+
     Private Sub Form_Options_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Call LoadSettings()
 
