@@ -2,14 +2,10 @@ Imports Microsoft.Win32
 
 Public Class Form_Options
 
-    ' Closing the window disposes it; the new one that My.Forms makes for the idle flash's timer is never
-    ' shown, so it reads the saved delay here.
+    ' Loads on creation, not on Load: closing the window disposes it, and the new one that My.Forms
+    ' makes for the idle flash's timer is never shown.
     Public Sub New()
         InitializeComponent()
-        Call LoadSettings()
-    End Sub
-
-    Private Sub Form_Options_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Call LoadSettings()
 
     End Sub
